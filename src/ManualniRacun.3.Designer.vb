@@ -1,0 +1,4 @@
+Partial Class ManualniRacun
+    Inherits System.Windows.Forms.Form
+
+End Class
