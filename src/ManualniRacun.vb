@@ -178,4 +178,452 @@ Partial Public Class ManualniRacun
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Builds a new ReqToFisk from the current state of the form each time, so nothing carries over
+    ''' from the previous receipt.
+    ''' </summary>
+    Public Sub SetReq()
+        Req = New ReqToFisk
+        If TxtNazivRadnika.Text <> "" Or TxtBrKasa.Text <> "" Then
+            Req.cashier = ""
+            If TxtNazivRadnika.Text <> "" Then Req.cashier &= TxtNazivRadnika.Text
+
+            If TxtBrKasa.Text <> "" Then
+                ' The slash is only added when the cashier text is already longer than one
+                ' character. "Ana" with register "3" gives "Ana/3", but a one-letter name gives
+                ' "A3".
+                If Req.cashier.Length > 1 Then
+                    Req.cashier &= "/" & TxtBrKasa.Text
+                Else
+                    Req.cashier &= TxtBrKasa.Text
+                End If
+            End If
+        End If
+        ' An empty buyer ID is sent as a single space, not as an empty string.
+        If TxtKupacId.Text = "" Then
+            Req.buyerId = " "
+        Else
+            ' Only the part of the selected combo item before the first ": " is kept as the code.
+            ' Item "10: ..." with ID "123" gives "10: 123". An item must be selected whenever the
+            ' ID box has text.
+            Dim BuyerSplit() As String = Split(CBIdSifra.SelectedItem.ToString, ": ")
+            Req.buyerId = BuyerSplit(0) & ": " & TxtKupacId.Text
+        End If
+        If TxtKupacDoc.Text <> "" Then
+            Dim BuyerSplitDoc() As String = Split(CBIdDoc.SelectedItem.ToString, ": ")
+            Req.buyerCostCenterId = BuyerSplitDoc(0) & ": " & TxtKupacDoc.Text
+        End If
+
+
+        ' Demo mode always sends invoice type 3, the same code as the training button, whatever
+        ' button is checked.
+        If Demo = True Then
+            Req.invoiceType = 3
+        Else
+            ' If no invoice-type button is checked, invoiceType is not set here.
+            If RBPromet.Checked Then Req.invoiceType = 0
+            If RBPred.Checked Then Req.invoiceType = 1
+            If RBKopija.Checked Then Req.invoiceType = 2
+            If RBObuka.Checked Then Req.invoiceType = 3
+            If RBAvans.Checked Then Req.invoiceType = 4
+        End If
+
+        If RBProdaja.Checked Then Req.transactionType = 0
+        If RBRefund.Checked Then Req.transactionType = 1
+
+
+        If TxtRefDocBr.Text = "" Then
+        Else
+            Req.referentDocumentNumber = TxtRefDocBr.Text
+            ' The text is converted to Date with the current culture. The parts below are not
+            ' zero-padded, so month 3 is written as "3".
+            Dim MyDate As Date = TxtRefDocDt.Text
+            Req.referentDocumentDT = MyDate.Year.ToString & "/" & MyDate.Month.ToString & "/" & MyDate.Day.ToString &
+                " " & MyDate.Hour.ToString & ":" & MyDate.Minute.ToString & ":" & MyDate.Second.ToString & "." & MyDate.Millisecond.ToString
+
+        End If
+
+        If CheckAvans.Checked = True Then
+            Req.fromAvans = TxtAvans.Text
+            ' Rounds the advance away from zero, so 0.125 becomes 0.13. The payment amounts below
+            ' use Math.Round's default of rounding to even, so 0.125 becomes 0.12.
+            Req.fromAvans = Math.Round(Req.fromAvans, 2, MidpointRounding.AwayFromZero)
+
+        Else
+            Req.fromAvans = 0
+        End If
+
+        ' The issue date is only sent for advance invoices that have a date filled in.
+        If RBAvans.Checked Then
+            If TxtDatAvans.Text <> "" Then
+                Req.dateAndTimeOfIssue = TxtDatAvans.Text
+            End If
+        End If
+
+        Req.print = 1
+        Req.reprint = 0
+        ' Change is worked out from the text boxes, not from Req.payment, so it does not depend on
+        ' the payment loop below.
+        Req.cashBack = CashBackCalc()
+
+        ' Grid columns are read by position: 0 GTIN, 1 name, 2 unit price, 3 quantity, 4 labels, 5
+        ' total. Reordering the columns changes the request.
+        For ii = 0 To DataArtikla.Rows.Count - 1
+
+            Dim art1 As New ReqToFisk.art
+            If Not IsDBNull(DataArtikla.Rows(ii).Cells(0).Value) Then
+                art1.GTIN = DataArtikla.Rows(ii).Cells(0).Value
+            End If
+
+            art1.name = DataArtikla.Rows(ii).Cells(1).Value
+            art1.unitPrice = DataArtikla.Rows(ii).Cells(2).Value
+            art1.quantity = DataArtikla.Rows(ii).Cells(3).Value
+            ' Each character of the label string becomes its own label, so "AB" becomes "A" and
+            ' "B".
+            Dim TarArr = DataArtikla.Rows(ii).Cells(4).Value.ToString.ToCharArray
+            If TarArr.Count > 0 Then
+                For Each Tar In TarArr
+                    art1.labels.Add(Tar.ToString)
+                Next
+            End If
+            art1.totalAmount = DataArtikla.Rows(ii).Cells(5).Value
+            Req.item.Add(art1)
+        Next
+
+        ' A checked method with an empty amount is still sent, with amount 0. Payments are added
+        ' in this order: cash (1), other (0), card (2), cheque (3), transfer (4), voucher (5),
+        ' instant (6).
+        If CheckGotovina.Checked = True Then
+            Dim paym1 As New ReqToFisk.paymentModel
+            paym1.paymentType = 1
+            If TxtGotovina.Text <> "" Then
+                paym1.amount = TxtGotovina.Text
+                paym1.amount = Math.Round(paym1.amount, 2)
+            Else
+                paym1.amount = 0
+            End If
+            Req.payment.Add(paym1)
+        End If
+        If CheckDrugi.Checked = True Then
+            Dim paym1 As New ReqToFisk.paymentModel
+            paym1.paymentType = 0
+            If TxtDrugi.Text <> "" Then
+                paym1.amount = TxtDrugi.Text
+                paym1.amount = Math.Round(paym1.amount, 2)
+            Else
+                paym1.amount = 0
+            End If
+            Req.payment.Add(paym1)
+        End If
+
+
+        If CheckKartica.Checked = True Then
+            Dim paym1 As New ReqToFisk.paymentModel
+            paym1.paymentType = 2
+            If TxtKartica.Text <> "" Then
+                paym1.amount = TxtKartica.Text
+                paym1.amount = Math.Round(paym1.amount, 2)
+            Else
+                paym1.amount = 0
+            End If
+            Req.payment.Add(paym1)
+        End If
+
+        If CheckCek.Checked = True Then
+            Dim paym1 As New ReqToFisk.paymentModel
+            paym1.paymentType = 3
+
+            If TxtCek.Text <> "" Then
+                paym1.amount = TxtCek.Text
+                paym1.amount = Math.Round(paym1.amount, 2)
+            Else
+                paym1.amount = 0
+            End If
+
+            Req.payment.Add(paym1)
+        End If
+
+        If CheckVirman.Checked = True Then
+            Dim paym1 As New ReqToFisk.paymentModel
+            paym1.paymentType = 4
+            If TxtVirman.Text <> "" Then
+                paym1.amount = TxtVirman.Text
+                paym1.amount = Math.Round(paym1.amount, 2)
+            Else
+                paym1.amount = 0
+            End If
+            Req.payment.Add(paym1)
+        End If
+
+        If CheckVoucer.Checked = True Then
+            Dim paym1 As New ReqToFisk.paymentModel
+            paym1.paymentType = 5
+            If TxtVoucer.Text <> "" Then
+                paym1.amount = TxtVoucer.Text
+                paym1.amount = Math.Round(paym1.amount, 2)
+            Else
+                paym1.amount = 0
+            End If
+            Req.payment.Add(paym1)
+        End If
+
+        If CheckInstant.Checked = True Then
+            Dim paym1 As New ReqToFisk.paymentModel
+            paym1.paymentType = 6
+            If TxtInstant.Text <> "" Then
+                paym1.amount = TxtInstant.Text
+                paym1.amount = Math.Round(paym1.amount, 2)
+            Else
+                paym1.amount = 0
+            End If
+            Req.payment.Add(paym1)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Subtracts each checked, non-empty payment from the total due. Only an overpayment becomes
+    ''' change: total 100 with cash 150 gives 50. Underpayment returns 0. The advance is not
+    ''' subtracted here.
+    ''' </summary>
+    Public Function CashBackCalc() As Double
+        Dim kusur As Double = 0
+        Dim IznosKusur As Double
+        IznosKusur = TxtUkupNapl.Text
+
+        If CheckGotovina.Checked = True Then
+            If TxtGotovina.Text <> "" Then
+                IznosKusur = IznosKusur - TxtGotovina.Text
+            End If
+        End If
+
+        If CheckKartica.Checked = True Then
+            If TxtKartica.Text <> "" Then
+                IznosKusur = IznosKusur - TxtKartica.Text
+            End If
+        End If
+
+        If CheckVirman.Checked = True Then
+            If TxtVirman.Text <> "" Then
+                IznosKusur = IznosKusur - TxtVirman.Text
+            End If
+        End If
+
+        If CheckCek.Checked = True Then
+            If TxtCek.Text <> "" Then
+                IznosKusur = IznosKusur - TxtCek.Text
+            End If
+        End If
+
+        If CheckVoucer.Checked = True Then
+            If TxtVoucer.Text <> "" Then
+                IznosKusur = IznosKusur - TxtVoucer.Text
+            End If
+        End If
+
+        If CheckInstant.Checked = True Then
+            If TxtInstant.Text <> "" Then
+                IznosKusur = IznosKusur - TxtInstant.Text
+            End If
+        End If
+
+        If CheckDrugi.Checked = True Then
+            If TxtDrugi.Text <> "" Then
+                IznosKusur = IznosKusur - TxtDrugi.Text
+            End If
+        End If
+
+        If IznosKusur < 0 Then
+            kusur = Math.Abs(IznosKusur)
+            kusur = Math.Round(kusur, 2)
+        End If
+        Return kusur
+    End Function
+
+    ''' <summary>
+    ''' SetReq reads straight from the controls, so it has to run before RefreshRacun and before the
+    ''' receipt number moves on. If validation fails, nothing is sent and BrRac stays the same.
+    ''' </summary>
+    Private Sub BtnNaplati_Click(sender As Object, e As EventArgs) Handles BtnNaplati.Click
+        If IsValidRac() Then
+            SetReq()
+            Par.FromManualRac(Req)
+            RefreshRacun()
+            BrRac += 1
+            TxtBrRac.Text = BrRac
+            TxtBarkod.Focus()
+        End If
+    End Sub
+
+    Private Sub CheckAvans_CheckedChanged(sender As Object, e As EventArgs) Handles CheckAvans.CheckedChanged
+        If CheckAvans.Checked Then
+            TxtAvans.ReadOnly = False
+        Else
+            TxtAvans.ReadOnly = True
+        End If
+    End Sub
+
+    Private Sub TxtAvans_TextChanged(sender As Object, e As EventArgs) Handles TxtAvans.TextChanged
+        TxtAvans.BackColor = Color.White
+    End Sub
+
+    Private Sub BtnArtikli_Click(sender As Object, e As EventArgs) Handles BtnArtikli.Click
+        ' Opened with Show, not ShowDialog, so this form stays usable while the item list is open.
+        Dim SS As New SifarShow
+        SS.Par = Me
+        SS.Tarifs = LabelHelper
+        SS.FromMan = True
+        SS.Show()
+    End Sub
+
+    Private Sub ManualniRacun_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+    ''' <summary>
+    ''' Reads columns 2 to 5 of the current binding row. A DBNull leaves the existing text
+    ''' unchanged.
+    ''' </summary>
+    Private Sub ShowArt()
+        If SifarBindingSource.Count > 0 Then
+            If Not IsDBNull(SifarBindingSource.Current(2)) Then TxtNaziv.Text = SifarBindingSource.Current(2)
+            If Not IsDBNull(SifarBindingSource.Current(3)) Then TxtJmere.Text = SifarBindingSource.Current(3)
+            If Not IsDBNull(SifarBindingSource.Current(4)) Then TxtJcena.Text = SifarBindingSource.Current(4)
+            If Not IsDBNull(SifarBindingSource.Current(5)) Then TxtLabels.Text = SifarBindingSource.Current(5)
+
+        End If
+    End Sub
+    Public Sub AddArtFromList(gtin As String, Naziv As String, Jmere As String, Jcena As Double, Labels As String)
+        TxtBarkod.Text = gtin
+        TxtNaziv.Text = Naziv
+        TxtJmere.Text = Jmere
+        ' The "n" format uses the current culture's number format with two decimals, e.g. 1234.5
+        ' becomes "1,234.50" under en-US.
+        TxtJcena.Text = Jcena.ToString("n")
+        TxtLabels.Text = Labels
+
+    End Sub
+
+    Private Sub BtnBrisiOzn_Click(sender As Object, e As EventArgs) Handles BtnBrisiOzn.Click
+        TxtLabels.Clear()
+    End Sub
+
+    Private Sub BtnDodajOzn_Click(sender As Object, e As EventArgs) Handles BtnDodajOzn.Click
+        If ListLabels.Items.Count > 0 And ListLabels.SelectedIndex <> -1 Then
+            Dim SelTarLab = ListLabels.SelectedItem.ToString
+            ' Only the text before the first "-" of the selected item is appended. SetReq later
+            ' splits TxtLabels into single characters, so a longer prefix becomes several labels.
+            Dim TarArr = SelTarLab.Split("-"c)
+            ' The Contains check keeps the same label from being added twice.
+            If TxtLabels.Text.Contains(TarArr(0)) Then
+            Else
+                TxtLabels.Text &= TarArr(0)
+            End If
+        End If
+    End Sub
+
+    Private Sub RBAvans_CheckedChanged(sender As Object, e As EventArgs) Handles RBAvans.CheckedChanged
+        If RBAvans.Checked Then
+            TxtDatAvans.ReadOnly = False
+            TxtDatAvans.Focus()
+        Else
+            TxtDatAvans.ReadOnly = True
+        End If
+    End Sub
+    Private Sub ClearUplataBox()
+        TxtGotovina.Clear()
+        CheckGotovina.Checked = False
+        TxtKartica.Clear()
+        CheckKartica.Checked = False
+        TxtVirman.Clear()
+        CheckVirman.Checked = False
+        TxtVoucer.Clear()
+        CheckVoucer.Checked = False
+        TxtCek.Clear()
+        CheckCek.Checked = False
+        TxtInstant.Clear()
+        CheckInstant.Checked = False
+        TxtDrugi.Clear()
+        CheckDrugi.Checked = False
+    End Sub
+
+    ''' <summary>
+    ''' Each of these buttons clears all seven payment methods first, then puts the whole total on
+    ''' one method. Only the cash button leaves focus on the amount box, so the amount tendered can
+    ''' be typed in for change.
+    ''' </summary>
+    Private Sub BtnAddGot_Click(sender As Object, e As EventArgs) Handles BtnAddGot.Click
+        ClearUplataBox()
+        CheckGotovina.Checked = True
+        TxtGotovina.Text = TxtUkupNapl.Text
+        TxtGotovina.Focus()
+    End Sub
+
+    Private Sub BtnAddVir_Click(sender As Object, e As EventArgs) Handles BtnAddVir.Click
+        ClearUplataBox()
+
+        CheckVirman.Checked = True
+        TxtVirman.Text = TxtUkupNapl.Text
+        BtnNaplati.Focus()
+    End Sub
+
+
+    Private Sub BtnAddVou_Click(sender As Object, e As EventArgs) Handles BtnAddVou.Click
+        ClearUplataBox()
+
+        CheckVoucer.Checked = True
+        TxtVoucer.Text = TxtUkupNapl.Text
+        BtnNaplati.Focus()
+    End Sub
+
+    Private Sub BtnAddDrugi_Click(sender As Object, e As EventArgs) Handles BtnAddDrugi.Click
+        ClearUplataBox()
+        CheckDrugi.Checked = True
+        TxtDrugi.Text = TxtUkupNapl.Text
+        BtnNaplati.Focus()
+    End Sub
+
+    Private Sub BtnAddKart_Click(sender As Object, e As EventArgs) Handles BtnAddKart.Click
+        ClearUplataBox()
+
+        CheckKartica.Checked = True
+        TxtKartica.Text = TxtUkupNapl.Text
+        BtnNaplati.Focus()
+
+    End Sub
+
+    Private Sub BtnAddCek_Click(sender As Object, e As EventArgs) Handles BtnAddCek.Click
+        ClearUplataBox()
+
+        CheckCek.Checked = True
+        TxtCek.Text = TxtUkupNapl.Text
+        BtnNaplati.Focus()
+
+    End Sub
+
+    Private Sub BtnAddInst_Click(sender As Object, e As EventArgs) Handles BtnAddInst.Click
+        ClearUplataBox()
+
+        CheckInstant.Checked = True
+        TxtInstant.Text = TxtUkupNapl.Text
+        BtnNaplati.Focus()
+    End Sub
+
+    Private Sub TxtJmere_TextChanged(sender As Object, e As EventArgs) Handles TxtJmere.TextChanged
+        TxtJmere.BackColor = Color.AntiqueWhite
+
+    End Sub
+
+    Private Sub TxtDatAvans_TextChanged(sender As Object, e As EventArgs) Handles TxtDatAvans.TextChanged
+        TxtDatAvans.BackColor = Color.AntiqueWhite
+
+    End Sub
+
+    Private Sub BtnRacuni_Click(sender As Object, e As EventArgs) Handles BtnRacuni.Click
+        Dim dForm = New DataForm
+        dForm.Show()
+    End Sub
+
+    Private Sub TxtNazivRadnika_TextChanged(sender As Object, e As EventArgs) Handles TxtNazivRadnika.TextChanged
+        TxtNazivRadnika.BackColor = Color.White
+    End Sub
 End Class

@@ -1,4 +1,0 @@
-Partial Class ManualniRacun
-    Inherits System.Windows.Forms.Form
-
-End Class
