@@ -2,7 +2,7 @@ Imports System.Text.RegularExpressions
 Partial Public Class ManualniRacun
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents MivotroDatabaseDataSet As Global.ValriNix.MivotroDatabaseDataSet
+    Friend WithEvents MivotroDatabaseDataSet As Global.ValriNix.MidlDatabaseDataSet
 
     ''' <summary>
     ''' On first display, fills in the receipt number, a zero total and the label list, then puts
@@ -104,7 +104,7 @@ Partial Public Class ManualniRacun
             ' An empty barcode on Enter does nothing. It is neither looked up nor added.
             If TxtBarkod.Text <> "" Then
                 Try
-                    SifarTableAdapter.Barkod(MivotroDatabaseDataSet.Sifar, TxtBarkod.Text)
+                    SifarTableAdapter.Barkod(MidlDatabaseDataSet.Sifar, TxtBarkod.Text)
                 Catch ex As Exception
 
                 End Try
