@@ -162,9 +162,10 @@ Partial Public Class ManualniRacun
     End Sub
 
     ''' <summary>
-    ''' Enter on the cash amount moves to the charge button rather than pressing it.
+    ''' Enter on the cash amount, or on another payment's or the advance's, moves to the charge
+    ''' button rather than pressing it.
     ''' </summary>
-    Private Sub TxtGotovina_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtGotovina.KeyPress
+    Private Sub TxtGotovina_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtGotovina.KeyPress, TxtAvans.KeyPress, TxtKartica.KeyPress, TxtCek.KeyPress, TxtVirman.KeyPress, TxtVoucer.KeyPress, TxtInstant.KeyPress, TxtDrugi.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             BtnNaplati.Focus()
         End If
@@ -477,7 +478,7 @@ Partial Public Class ManualniRacun
     End Sub
 
     Private Sub ManualniRacun_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-
+        separator = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
     End Sub
     ''' <summary>
     ''' Reads columns 2 to 5 of the current binding row. A DBNull leaves the existing text
@@ -625,5 +626,157 @@ Partial Public Class ManualniRacun
 
     Private Sub TxtNazivRadnika_TextChanged(sender As Object, e As EventArgs) Handles TxtNazivRadnika.TextChanged
         TxtNazivRadnika.BackColor = Color.White
+    End Sub
+
+    ''' <summary>
+    ''' Adds the article in the fields to the receipt in the column order that SetReq reads, sums
+    ''' the total and clears the fields for the next article. An empty name, a price or quantity
+    ''' that isn't a number, an empty unit or no tax label is marked red and focused instead.
+    ''' </summary>
+    Private Sub DodajArtikla()
+        Dim Box As TextBox = Nothing
+        If TxtNaziv.Text = "" Then
+            Box = TxtNaziv
+        ElseIf Not IsNumeric(TxtJcena.Text) Then
+            Box = TxtJcena
+        ElseIf Not IsNumeric(Txtkol.Text) Then
+            Box = Txtkol
+        ElseIf TxtJmere.Text = "" Then
+            Box = TxtJmere
+        ElseIf TxtLabels.Text = "" Then
+            Box = TxtLabels
+        End If
+        If Box IsNot Nothing Then
+            Box.BackColor = Color.Red
+            Box.Focus()
+            Return
+        End If
+
+        Dim Jcena As Double = TxtJcena.Text
+        Dim Kol As Double = Txtkol.Text
+        DataArtikla.Rows.Add(TxtBarkod.Text, TxtNaziv.Text, Jcena, Kol, TxtLabels.Text, Math.Round(Jcena * Kol, 2))
+        SumUkupno()
+        TxtBarkod.Clear()
+        TxtNaziv.Clear()
+        TxtJmere.Clear()
+        TxtJcena.Clear()
+        TxtLabels.Clear()
+        Txtkol.Text = "1"
+        TxtBarkod.Focus()
+    End Sub
+
+    Private Sub SumUkupno()
+        Dim Ukupno As Double = 0
+        For Each Row As DataGridViewRow In DataArtikla.Rows
+            Ukupno += Row.Cells(5).Value
+        Next
+        TxtUkupNapl.Text = Ukupno.ToString("0.00")
+    End Sub
+
+    Private Sub BtnAddArt_Click(sender As Object, e As EventArgs) Handles BtnAddArt.Click
+        DodajArtikla()
+    End Sub
+
+    Private Sub BtnDelArt_Click(sender As Object, e As EventArgs) Handles BtnDelArt.Click
+        If DataArtikla.CurrentRow IsNot Nothing Then
+            DataArtikla.Rows.Remove(DataArtikla.CurrentRow)
+            SumUkupno()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Typing clears a red mark: these boxes get back the designer's AntiqueWhite, the ones below
+    ''' the default White.
+    ''' </summary>
+    Private Sub TxtAntiqueWhite_TextChanged(sender As Object, e As EventArgs) Handles TxtNaziv.TextChanged, TxtJcena.TextChanged, Txtkol.TextChanged, TxtLabels.TextChanged, TxtBrRac.TextChanged
+        CType(sender, TextBox).BackColor = Color.AntiqueWhite
+    End Sub
+
+    Private Sub TxtWhite_TextChanged(sender As Object, e As EventArgs) Handles TxtBarkod.TextChanged, TxtKupacId.TextChanged, TxtKupacDoc.TextChanged, TxtRefDocBr.TextChanged, TxtRefDocDt.TextChanged
+        CType(sender, TextBox).BackColor = Color.White
+    End Sub
+
+    ''' <summary>
+    ''' Refuses, with a message, a red mark on the box and focus there, a receipt that SetReq,
+    ''' CashBackCalc or the fiscal processor cannot take.
+    ''' </summary>
+    Private Function IsValidRac() As Boolean
+        If DataArtikla.Rows.Count = 0 Then Return Odbij(TxtBarkod, "Račun nema nijedan artikal.")
+        If TxtBrRac.Text = "" Then Return Odbij(TxtBrRac, "Upišite broj računa.")
+        If TxtNazivRadnika.Text = "" Then Return Odbij(TxtNazivRadnika, "Upišite ime radnika.")
+        If TxtKupacDoc.Text <> "" And TxtKupacId.Text = "" Then Return Odbij(TxtKupacId, "Uz opcionalno polje kupca upišite ID kupca.")
+        If RBRefund.Checked And TxtRefDocBr.Text = "" Then Return Odbij(TxtRefDocBr, "Za refundaciju upišite broj referentnog dokumenta.")
+        If TxtRefDocBr.Text <> "" And Not IsDate(TxtRefDocDt.Text) Then Return Odbij(TxtRefDocDt, "Datum referentnog dokumenta nije ispravan.")
+        If CheckAvans.Checked And Not IsNumeric(TxtAvans.Text) Then Return Odbij(TxtAvans, "Iznos avansa nije broj.")
+        If RBAvans.Checked And TxtDatAvans.Text <> "" And Not IsDate(TxtDatAvans.Text) Then Return Odbij(TxtDatAvans, "Datum uplate avansa nije ispravan.")
+        Return True
+    End Function
+
+    Private Function Odbij(Box As TextBox, Poruka As String) As Boolean
+        Box.BackColor = Color.Red
+        Box.Focus()
+        MsgBox(Poruka)
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Clears the form for the next receipt; the cashier and the register stay.
+    ''' </summary>
+    Private Sub RefreshRacun()
+        DataArtikla.Rows.Clear()
+        SumUkupno()
+        ClearUplataBox()
+        TxtKupacId.Clear()
+        TxtKupacDoc.Clear()
+        TxtRefDocBr.Clear()
+        TxtRefDocDt.Clear()
+        CheckAvans.Checked = False
+        TxtAvans.Clear()
+        TxtDatAvans.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Prints the last receipt again; before the first receipt there is nothing to print.
+    ''' </summary>
+    Private Sub BtnReset_Click(sender As Object, e As EventArgs) Handles BtnReset.Click
+        If Req IsNot Nothing Then
+            Req.reprint = 1
+            Par.FromManualRac(Req)
+        End If
+    End Sub
+
+    Private Sub BtnExit_Click(sender As Object, e As EventArgs) Handles BtnExit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A payment's amount box is editable only while its method is checked.
+    ''' </summary>
+    Private Sub CheckGotovina_CheckedChanged(sender As Object, e As EventArgs) Handles CheckGotovina.CheckedChanged
+        TxtGotovina.ReadOnly = Not CheckGotovina.Checked
+    End Sub
+
+    Private Sub CheckKartica_CheckedChanged(sender As Object, e As EventArgs) Handles CheckKartica.CheckedChanged
+        TxtKartica.ReadOnly = Not CheckKartica.Checked
+    End Sub
+
+    Private Sub CheckCek_CheckedChanged(sender As Object, e As EventArgs) Handles CheckCek.CheckedChanged
+        TxtCek.ReadOnly = Not CheckCek.Checked
+    End Sub
+
+    Private Sub CheckVirman_CheckedChanged(sender As Object, e As EventArgs) Handles CheckVirman.CheckedChanged
+        TxtVirman.ReadOnly = Not CheckVirman.Checked
+    End Sub
+
+    Private Sub CheckVoucer_CheckedChanged(sender As Object, e As EventArgs) Handles CheckVoucer.CheckedChanged
+        TxtVoucer.ReadOnly = Not CheckVoucer.Checked
+    End Sub
+
+    Private Sub CheckInstant_CheckedChanged(sender As Object, e As EventArgs) Handles CheckInstant.CheckedChanged
+        TxtInstant.ReadOnly = Not CheckInstant.Checked
+    End Sub
+
+    Private Sub CheckDrugi_CheckedChanged(sender As Object, e As EventArgs) Handles CheckDrugi.CheckedChanged
+        TxtDrugi.ReadOnly = Not CheckDrugi.Checked
     End Sub
 End Class
