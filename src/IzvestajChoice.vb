@@ -147,8 +147,8 @@ Public Class IzvestajChoice
                             RacIzvPay.UkupPay = pay.amount
                             RacIzvPay.NazivPay = WichPay(pay.paymentType)
                             IlusPays.Add(RacIzvPay)
-                            ' Only normal sales feed this sum, and it is compared against IlUkup
-                            ' below.
+                            ' Normal sales and advances feed this sum, and it is compared against
+                            ' IlUkup below.
                             UkupIlusRaus += RacIzvPay.UkupPay
                         Next
                     End If
@@ -164,8 +164,10 @@ Public Class IzvestajChoice
                             RacIzvPay.UkupPay = pay.amount
                             RacIzvPay.NazivPay = WichPay(pay.paymentType)
                             ' For advances the issued total comes from payments, because the
-                            ' receipt carries no item lines that are summed.
+                            ' receipt carries no item lines that are summed. The payment sum takes
+                            ' them too, so only normal sales' change stands between the two.
                             IlUkup += pay.amount
+                            UkupIlusRaus += pay.amount
                             UkupUplataAvansa += pay.amount
                             IlusPays.Add(RacIzvPay)
                         Next
@@ -240,9 +242,15 @@ Public Class IzvestajChoice
                         Dim RacIzv As RacIzvModel = New RacIzvModel
                         RacIzv.Sifra = " "
                         If Rac.Rac.invoiceType = IT.ProForma Then
+                            ' Stays out of the storno totals, as a pro forma sale stays out of the
+                            ' issued ones.
                             RacIzv.NazivArtikla = "Refundacija uplaćeni Predračuna"
                         Else
                             RacIzv.NazivArtikla = "Refundacija Avansa"
+                            StornUkup += Ukup
+                            For Each txg In Rac.Odg.taxItems
+                                StornPDV += txg.amount
+                            Next
                         End If
                         RacIzv.Kolicina = 1
                         RacIzv.Ukup = Ukup

@@ -79,6 +79,25 @@ Public Class IzvestajTests
     End Sub
 
     <Fact>
+    Public Sub AnAdvanceLeavesTheChangeOffCashAndItsRefundCountsAsStorno()
+        Dim Avans As New ReqToFisk With {.invoiceType = 4}
+        Avans.payment.Add(Pay(2, 60))
+        Upisi(New Date(2026, 3, 10, 9, 0, 0), Avans, "AV-1", 10)
+        Dim Prodaja As New ReqToFisk
+        Prodaja.item.Add(Art("Hleb", 1, 60))
+        Prodaja.payment.Add(Pay(1, 100))
+        Upisi(New Date(2026, 3, 10, 10, 0, 0), Prodaja, "P-1", 10)
+        Dim Refund As New ReqToFisk With {.invoiceType = 4, .transactionType = 1}
+        Refund.payment.Add(Pay(2, 60))
+        Upisi(New Date(2026, 3, 10, 11, 0, 0), Refund, "R-1", 10)
+
+        Izvestaj(New Date(2026, 3, 10), New Date(2026, 3, 10))
+        Dim R = Forme(Of IzvestajReport).Single
+        Assert.Equal({"Kartica 60", "Gotovina 60"}, R.UplataTips.Select(Function(p) $"{p.NazivPay} {p.UkupPay}"))
+        Assert.Equal(Iznosi(120, 20, 60, 10, 60, 10, 60), Iznosi(R.IzlUkup, R.IzlPDV, R.StornUkup, R.StornPDV, R.Promet, R.PrometPDV, R.Pazar))
+    End Sub
+
+    <Fact>
     Public Sub APeriodIsCheckedBeforeTheReport()
         Dim IC = Izvestaj(New Date(2026, 3, 6), New Date(2026, 3, 7))
         Assert.Equal("Nismo našli promet na dodatno vreme", IC.TxtStatus.Text)
