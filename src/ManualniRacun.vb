@@ -106,9 +106,9 @@ Partial Public Class ManualniRacun
                 Try
                     SifarTableAdapter.Barkod(MidlDatabaseDataSet.Sifar, TxtBarkod.Text)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
+                    Exit Sub
                 End Try
-                ' These run after the lookup whether or not it raised an exception.
                 ShowArt()
                 DodajArtikla()
             End If
