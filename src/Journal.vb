@@ -1,7 +1,7 @@
 Public Class Journal
 
     Public RacBr As String
-    Public a As String
+    Public JournalText As String
 
     Private Sub BtnClose_Click(sender As Object, e As EventArgs) Handles BtnClose.Click
         Me.Close()
@@ -12,7 +12,7 @@ Public Class Journal
     ''' </summary>
     Private Sub Journal_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Me.Text = RacBr
-        Rt.Text = a
+        Rt.Text = JournalText
     End Sub
 
 

@@ -101,7 +101,7 @@ Public Class Main
     Private Sub ShowJournal(Odg As OdgovorModel)
         Dim J As New Journal
         J.RacBr = Odg.invoiceNumber
-        J.a = Odg.journal
+        J.JournalText = Odg.journal
         J.Show()
     End Sub
 End Class

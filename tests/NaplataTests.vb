@@ -97,7 +97,7 @@ Public Class NaplataTests
         Dim Journals = Forme(Of Journal)
         Assert.Equal(2, Journals.Count)
         Assert.Equal(Journals(0).RacBr, Journals(1).RacBr)
-        Assert.Equal(Journals(0).a, Journals(1).a)
+        Assert.Equal(Journals(0).JournalText, Journals(1).JournalText)
         Assert.Equal(1, BrojRacuna())
     End Sub
 
