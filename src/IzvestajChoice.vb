@@ -554,11 +554,11 @@ Public Class IzvestajChoice
     ''' included, is swallowed. The other date fields follow the same pattern.
     ''' </summary>
     Private Sub TxtOdDan_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtOdDan.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtOdMesec.Focus()
         End If
         Dim reg As New Text.RegularExpressions.Regex("[0-9]")
-        If (Asc(e.KeyChar) <> 8) Then
+        If (Asc(e.KeyChar) <> Keys.Back) Then
             If reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -575,11 +575,11 @@ Public Class IzvestajChoice
     End Sub
 
     Private Sub TxtOdMesec_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtOdMesec.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtOdGodina.Focus()
         End If
         Dim reg As New Text.RegularExpressions.Regex("[0-9]")
-        If (Asc(e.KeyChar) <> 8) Then
+        If (Asc(e.KeyChar) <> Keys.Back) Then
             If reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -593,11 +593,11 @@ Public Class IzvestajChoice
     End Sub
 
     Private Sub TxtOdGodina_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtOdGodina.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtDoDan.Focus()
         End If
         Dim reg As New Text.RegularExpressions.Regex("[0-9]")
-        If (Asc(e.KeyChar) <> 8) Then
+        If (Asc(e.KeyChar) <> Keys.Back) Then
             If reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -611,11 +611,11 @@ Public Class IzvestajChoice
     End Sub
 
     Private Sub TxtDoDan_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtDoDan.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtDoMesec.Focus()
         End If
         Dim reg As New Text.RegularExpressions.Regex("[0-9]")
-        If (Asc(e.KeyChar) <> 8) Then
+        If (Asc(e.KeyChar) <> Keys.Back) Then
             If reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -628,11 +628,11 @@ Public Class IzvestajChoice
         End If
     End Sub
     Private Sub TxtDoMesec_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtDoMesec.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             TxtDoGodina.Focus()
         End If
         Dim reg As New Text.RegularExpressions.Regex("[0-9]")
-        If (Asc(e.KeyChar) <> 8) Then
+        If (Asc(e.KeyChar) <> Keys.Back) Then
             If reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -646,11 +646,11 @@ Public Class IzvestajChoice
     End Sub
 
     Private Sub TxtDoGodina_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtDoGodina.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             BtnOk.Focus()
         End If
         Dim reg As New Text.RegularExpressions.Regex("[0-9]")
-        If (Asc(e.KeyChar) <> 8) Then
+        If (Asc(e.KeyChar) <> Keys.Back) Then
             If reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If

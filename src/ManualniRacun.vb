@@ -36,8 +36,8 @@ Partial Public Class ManualniRacun
             TxtNazivRadnika.Focus()
         End If
         Dim Reg As New Regex("[0-9]")
-        ' Backspace (8) is let through so typed digits can still be deleted.
-        If Asc(e.KeyChar) <> 8 Then
+        ' Backspace is let through so typed digits can still be deleted.
+        If Asc(e.KeyChar) <> Keys.Back Then
             ' A single character gives zero or one match, so anything but a digit is swallowed.
             If Reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
@@ -59,7 +59,7 @@ Partial Public Class ManualniRacun
             TxtKupacId.Focus()
         End If
         Dim Reg As New Regex("[0-9]")
-        If Asc(e.KeyChar) <> 8 Then
+        If Asc(e.KeyChar) <> Keys.Back Then
             If Reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -92,7 +92,7 @@ Partial Public Class ManualniRacun
         ' Only digits, '/', '.', ':' and space get through. The order and shape of the date are
         ' not checked here.
         Dim Reg As New Regex("[0-9/.: ]")
-        If Asc(e.KeyChar) <> 8 Then
+        If Asc(e.KeyChar) <> Keys.Back Then
             If Reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -133,7 +133,7 @@ Partial Public Class ManualniRacun
         If e.KeyChar = "." Or e.KeyChar = "," Then
             e.KeyChar = separator
         End If
-        If Asc(e.KeyChar) <> 8 Then
+        If Asc(e.KeyChar) <> Keys.Back Then
             If Reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -153,7 +153,7 @@ Partial Public Class ManualniRacun
         If e.KeyChar = "." Or e.KeyChar = "," Then
             e.KeyChar = separator
         End If
-        If Asc(e.KeyChar) <> 8 Then
+        If Asc(e.KeyChar) <> Keys.Back Then
             If Reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
@@ -173,7 +173,7 @@ Partial Public Class ManualniRacun
         If e.KeyChar = "." Or e.KeyChar = "," Then
             e.KeyChar = separator
         End If
-        If Asc(e.KeyChar) <> 8 Then
+        If Asc(e.KeyChar) <> Keys.Back Then
             If Reg.Matches(e.KeyChar.ToString).Count <> 1 Then
                 e.Handled = True
             End If
