@@ -217,21 +217,21 @@ Partial Public Class ManualniRacun
         End If
 
 
-        ' Demo mode always sends invoice type 3, the same code as the training button, whatever
-        ' button is checked.
+        ' Demo mode always sends the training invoice type, the same code as the training button,
+        ' whatever button is checked.
         If Demo = True Then
-            Req.invoiceType = 3
+            Req.invoiceType = IT.Training
         Else
             ' If no invoice-type button is checked, invoiceType is not set here.
-            If RBPromet.Checked Then Req.invoiceType = 0
-            If RBPred.Checked Then Req.invoiceType = 1
-            If RBKopija.Checked Then Req.invoiceType = 2
-            If RBObuka.Checked Then Req.invoiceType = 3
-            If RBAvans.Checked Then Req.invoiceType = 4
+            If RBPromet.Checked Then Req.invoiceType = IT.Normal
+            If RBPred.Checked Then Req.invoiceType = IT.ProForma
+            If RBKopija.Checked Then Req.invoiceType = IT.Copy
+            If RBObuka.Checked Then Req.invoiceType = IT.Training
+            If RBAvans.Checked Then Req.invoiceType = IT.Advance
         End If
 
-        If RBProdaja.Checked Then Req.transactionType = 0
-        If RBRefund.Checked Then Req.transactionType = 1
+        If RBProdaja.Checked Then Req.transactionType = TT.Sale
+        If RBRefund.Checked Then Req.transactionType = TT.Refund
 
 
         If TxtRefDocBr.Text = "" Then

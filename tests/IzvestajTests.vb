@@ -38,7 +38,7 @@ Public Class IzvestajTests
         Prodaja.item.AddRange({Art("Hleb", 2, 120), Art("Mleko", 1, 100), Art("Hleb", 1, 60)})
         Prodaja.payment.Add(Pay(1, 300))
         Upisi(Date.Today.AddHours(12), Prodaja, "P-1", 39.09)
-        Dim Refund As New ReqToFisk With {.transactionType = 1}
+        Dim Refund As New ReqToFisk With {.transactionType = TT.Refund}
         Refund.item.Add(Art("Mleko", 1, 100))
         Refund.payment.Add(Pay(1, 100))
         Upisi(Date.Today.AddHours(13), Refund, "R-1", 9.09)
@@ -61,14 +61,14 @@ Public Class IzvestajTests
 
     <Fact>
     Public Sub APeriodsReportTakesTheAdvancesVatOffItsFinalInvoiceAndFloorsCash()
-        Dim Avans As New ReqToFisk With {.invoiceType = 4}
+        Dim Avans As New ReqToFisk With {.invoiceType = IT.Advance}
         Avans.item.Add(Art("Knjiga", 1, 120))
         Avans.payment.Add(Pay(2, 120))
         Upisi(New Date(2026, 3, 4, 10, 0, 0), Avans, "AV-1", 20)
         Dim Konacni As New ReqToFisk With {.referentDocumentNumber = "AV-1", .referentDocumentDT = "2026/3/4 10:0:0.0", .fromAvans = 120}
         Konacni.item.Add(Art("Knjiga", 1, 120))
         Upisi(New Date(2026, 3, 5, 10, 0, 0), Konacni, "P-2", 20)
-        Dim Refund As New ReqToFisk With {.transactionType = 1}
+        Dim Refund As New ReqToFisk With {.transactionType = TT.Refund}
         Refund.item.Add(Art("Sok", 1, 50))
         Refund.payment.Add(Pay(1, 50))
         Upisi(New Date(2026, 3, 5, 11, 0, 0), Refund, "R-1", 0)
@@ -80,14 +80,14 @@ Public Class IzvestajTests
 
     <Fact>
     Public Sub AnAdvanceLeavesTheChangeOffCashAndItsRefundCountsAsStorno()
-        Dim Avans As New ReqToFisk With {.invoiceType = 4}
+        Dim Avans As New ReqToFisk With {.invoiceType = IT.Advance}
         Avans.payment.Add(Pay(2, 60))
         Upisi(New Date(2026, 3, 10, 9, 0, 0), Avans, "AV-1", 10)
         Dim Prodaja As New ReqToFisk
         Prodaja.item.Add(Art("Hleb", 1, 60))
         Prodaja.payment.Add(Pay(1, 100))
         Upisi(New Date(2026, 3, 10, 10, 0, 0), Prodaja, "P-1", 10)
-        Dim Refund As New ReqToFisk With {.invoiceType = 4, .transactionType = 1}
+        Dim Refund As New ReqToFisk With {.invoiceType = IT.Advance, .transactionType = TT.Refund}
         Refund.payment.Add(Pay(2, 60))
         Upisi(New Date(2026, 3, 10, 11, 0, 0), Refund, "R-1", 10)
 
