@@ -65,9 +65,9 @@ Public Class IzvestajChoice
     End Sub
 
     Private Sub MakeReport(ByVal Racuns As List(Of IzvModel), ByVal OdDate As Date, ByVal DoDate As Date)
-        Dim IlusRacs As List(Of RacIzvModel) = New List(Of RacIzvModel)
+        Dim IzlazRacs As List(Of RacIzvModel) = New List(Of RacIzvModel)
         Dim StornoRacs As List(Of RacIzvModel) = New List(Of RacIzvModel)
-        Dim IlusPays As List(Of RacIzvPayModel) = New List(Of RacIzvPayModel)
+        Dim IzlazPays As List(Of RacIzvPayModel) = New List(Of RacIzvPayModel)
         Dim StornoPays As List(Of RacIzvPayModel) = New List(Of RacIzvPayModel)
 
         Dim IlUkup As Double = 0
@@ -77,7 +77,7 @@ Public Class IzvestajChoice
         Dim Promet As Double
         Dim PrometPDV As Double
         Dim Pazar As Double
-        Dim UkupIlusRaus As Double = 0
+        Dim UkupUplata As Double = 0
 
         For Each Rac In Racuns
             If Rac.Rac.transactionType = TT.Sale Then
@@ -130,7 +130,7 @@ Public Class IzvestajChoice
                             ' Vrednost is filled in after the lines are merged.
                             RacIzv.Vrednost = 0
                             IlUkup += Item.totalAmount
-                            IlusRacs.Add(RacIzv)
+                            IzlazRacs.Add(RacIzv)
                         Next
                     End If
 
@@ -146,10 +146,10 @@ Public Class IzvestajChoice
                             RacIzvPay.IdPay = pay.paymentType
                             RacIzvPay.UkupPay = pay.amount
                             RacIzvPay.NazivPay = WichPay(pay.paymentType)
-                            IlusPays.Add(RacIzvPay)
+                            IzlazPays.Add(RacIzvPay)
                             ' Normal sales and advances feed this sum, and it is compared against
                             ' IlUkup below.
-                            UkupIlusRaus += RacIzvPay.UkupPay
+                            UkupUplata += RacIzvPay.UkupPay
                         Next
                     End If
 
@@ -167,9 +167,9 @@ Public Class IzvestajChoice
                             ' receipt carries no item lines that are summed. The payment sum takes
                             ' them too, so only normal sales' change stands between the two.
                             IlUkup += pay.amount
-                            UkupIlusRaus += pay.amount
+                            UkupUplata += pay.amount
                             UkupUplataAvansa += pay.amount
-                            IlusPays.Add(RacIzvPay)
+                            IzlazPays.Add(RacIzvPay)
                         Next
 
                         If (Rac.Odg.taxItems.Count > 0) Then
@@ -184,7 +184,7 @@ Public Class IzvestajChoice
                         RacIzv.Kolicina = 1
                         RacIzv.Ukup = UkupUplataAvansa
                         RacIzv.Vrednost = 0
-                        IlusRacs.Add(RacIzv)
+                        IzlazRacs.Add(RacIzv)
                     End If
                 End If
             Else
@@ -266,22 +266,22 @@ Public Class IzvestajChoice
         Promet = IlUkup - StornUkup
         PrometPDV = IlPDV - StornPDV
 
-        Dim SortedIlRacs As List(Of RacIzvModel) = SortRacIzv(IlusRacs)
+        Dim SortedIlRacs As List(Of RacIzvModel) = SortRacIzv(IzlazRacs)
         Dim SortedStRacs As List(Of RacIzvModel) = SortRacIzv(StornoRacs)
-        Dim SortedIlPays As List(Of RacIzvPayModel) = SortRacIzvPays(IlusPays)
+        Dim SortedIlPays As List(Of RacIzvPayModel) = SortRacIzvPays(IzlazPays)
         Dim SortedStPays As List(Of RacIzvPayModel) = SortRacIzvPays(StornoPays)
 
         ' Sale payments above the item totals are change handed back. The excess comes off every
         ' payment line named "Gotovina". For example, items of 950 paid with 1000 in cash leave
         ' the cash line at 950.
-        If IlUkup < UkupIlusRaus Then
+        If IlUkup < UkupUplata Then
             'Ako ima hteli da uplate ili da daju vise para nazad kusuri
             If SortedIlPays.Count > 0 Then
-                For Each ILipay In SortedIlPays
+                For Each IlPay In SortedIlPays
                     ' The match is on the display name, which WichPay also gives to ids outside 0
                     ' to 6.
-                    If (ILipay.NazivPay = "Gotovina") Then
-                        ILipay.UkupPay -= (UkupIlusRaus - IlUkup)
+                    If (IlPay.NazivPay = "Gotovina") Then
+                        IlPay.UkupPay -= (UkupUplata - IlUkup)
                     End If
                 Next
             End If
@@ -308,11 +308,11 @@ Public Class IzvestajChoice
         End If
 
         If (SortedStRacs.Count > 0) Then
-            For Each Stoirac In SortedStRacs
-                If (Stoirac.NazivArtikla = "Refundacija uplaćeni Predračuna" Or Stoirac.NazivArtikla = "Refundacija Avansa") Then
-                    Stoirac.Vrednost = Stoirac.Ukup
+            For Each StRac In SortedStRacs
+                If (StRac.NazivArtikla = "Refundacija uplaćeni Predračuna" Or StRac.NazivArtikla = "Refundacija Avansa") Then
+                    StRac.Vrednost = StRac.Ukup
                 Else
-                    Stoirac.Vrednost = Math.Round(Stoirac.Ukup / Stoirac.Kolicina, 2, MidpointRounding.AwayFromZero)
+                    StRac.Vrednost = Math.Round(StRac.Ukup / StRac.Kolicina, 2, MidpointRounding.AwayFromZero)
                 End If
             Next
         End If
