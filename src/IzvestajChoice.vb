@@ -145,7 +145,7 @@ Public Class IzvestajChoice
                             Dim RacIzvPay = New RacIzvPayModel
                             RacIzvPay.IdPay = pay.paymentType
                             RacIzvPay.UkupPay = pay.amount
-                            RacIzvPay.NazivPay = WichPay(pay.paymentType)
+                            RacIzvPay.NazivPay = WhichPay(pay.paymentType)
                             IzlazPays.Add(RacIzvPay)
                             ' Normal sales and advances feed this sum, and it is compared against
                             ' IlUkup below.
@@ -162,7 +162,7 @@ Public Class IzvestajChoice
                             Dim RacIzvPay = New RacIzvPayModel
                             RacIzvPay.IdPay = pay.paymentType
                             RacIzvPay.UkupPay = pay.amount
-                            RacIzvPay.NazivPay = WichPay(pay.paymentType)
+                            RacIzvPay.NazivPay = WhichPay(pay.paymentType)
                             ' For advances the issued total comes from payments, because the
                             ' receipt carries no item lines that are summed. The payment sum takes
                             ' them too, so only normal sales' change stands between the two.
@@ -220,7 +220,7 @@ Public Class IzvestajChoice
                             Dim RacIzvPay = New RacIzvPayModel
                             RacIzvPay.IdPay = pay.paymentType
                             RacIzvPay.UkupPay = pay.amount
-                            RacIzvPay.NazivPay = WichPay(pay.paymentType)
+                            RacIzvPay.NazivPay = WhichPay(pay.paymentType)
                             ' Refund payments add to no running total here. They only lower cash
                             ' on hand through PazarAmount.
                             StornoPays.Add(RacIzvPay)
@@ -235,7 +235,7 @@ Public Class IzvestajChoice
                             Dim RacIzvPay = New RacIzvPayModel
                             RacIzvPay.IdPay = pay.paymentType
                             RacIzvPay.UkupPay = pay.amount
-                            RacIzvPay.NazivPay = WichPay(pay.paymentType)
+                            RacIzvPay.NazivPay = WhichPay(pay.paymentType)
                             Ukup += pay.amount
                             StornoPays.Add(RacIzvPay)
                         Next
@@ -278,7 +278,7 @@ Public Class IzvestajChoice
             'Ako ima hteli da uplate ili da daju vise para nazad kusuri
             If SortedIlPays.Count > 0 Then
                 For Each IlPay In SortedIlPays
-                    ' The match is on the display name, which WichPay also gives to ids outside 0
+                    ' The match is on the display name, which WhichPay also gives to ids outside 0
                     ' to 6.
                     If (IlPay.NazivPay = "Gotovina") Then
                         IlPay.UkupPay -= (UkupUplata - IlUkup)
@@ -428,7 +428,7 @@ Public Class IzvestajChoice
     ''' <summary>
     ''' Any id not listed here falls back to "Gotovina".
     ''' </summary>
-    Private Function WichPay(ByVal Id As Integer) As String
+    Private Function WhichPay(ByVal Id As Integer) As String
         Dim name As String = "Gotovina"
         If Id = 0 Then name = "Drugi bezgotovinski"
         If Id = 1 Then name = "Gotovina"
