@@ -1,7 +1,3 @@
-Imports System.Drawing.Text.TextRenderingHint
-Imports System.Drawing.Printing
-
-
 Imports Microsoft.Reporting.WinForms
 
 Public Class IzvestajReport
@@ -44,9 +40,6 @@ Public Class IzvestajReport
         ' 1234.5 becomes "1,234.50" under en-US; only turnover and takings get " RSD".
         Dim repPar() As ReportParameter = {New ReportParameter("OdDate", OdDate), New ReportParameter("DoDate", DoDate), New ReportParameter("IzUkup", IzlUkup.ToString("n")), New ReportParameter("IzUkupPDV", IzlPDV.ToString("n")), New ReportParameter("StornUkup", StornUkup.ToString("n")), New ReportParameter("StornPDV", StornPDV.ToString("n")), New ReportParameter("PrometUkup", Promet.ToString("n") & " RSD"), New ReportParameter("PrometPDV", PrometPDV.ToString("n") & " RSD"), New ReportParameter("Pazar", Pazar.ToString("n") & " RSD")}
         Me.ReportViewer.LocalReport.SetParameters(repPar)
-        Me.ReportViewer.RefreshReport()
-        Me.ReportViewer.RefreshReport()
-        Me.ReportViewer.RefreshReport()
         Me.ReportViewer.RefreshReport()
 
     End Sub
