@@ -84,14 +84,14 @@ Public Class IzvestajChoice
                 If Rac.Rac.invoiceType = IT.Normal Then
                     'Ako ima vraceni avans
                     If String.IsNullOrEmpty(Rac.Rac.referentDocumentNumber) = False Then
-                        Dim ResponseDateTime As Date
+                        Dim ReferentDateTime As Date
                         If String.IsNullOrEmpty(Rac.Rac.referentDocumentDT) = False Then
                             ' Any failure here (unparsable date, read error, bad JSON) is
                             ' swallowed, and the advance VAT is then simply not subtracted.
                             Try
-                                ResponseDateTime = Date.Parse(Rac.Rac.referentDocumentDT)
-                                Dim dtp As Date = New Date(ResponseDateTime.Year, ResponseDateTime.Month, ResponseDateTime.Day, 0, 0, 1)
-                                Dim dtd As Date = New Date(ResponseDateTime.Year, ResponseDateTime.Month, ResponseDateTime.Day, 23, 59, 59)
+                                ReferentDateTime = Date.Parse(Rac.Rac.referentDocumentDT)
+                                Dim dtp As Date = New Date(ReferentDateTime.Year, ReferentDateTime.Month, ReferentDateTime.Day, 0, 0, 1)
+                                Dim dtd As Date = New Date(ReferentDateTime.Year, ReferentDateTime.Month, ReferentDateTime.Day, 23, 59, 59)
                                 ' This call also overwrites TxtStatus with the record count for
                                 ' that day.
                                 Dim Avans As List(Of IzvModel) = ReadAndConvertFromDatabase(dtp, dtd)
