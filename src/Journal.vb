@@ -12,7 +12,7 @@ Public Class Journal
     ''' </summary>
     Private Sub Journal_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Me.Text = RacBr
-        Rt.Text = JournalText
+        RT.Text = JournalText
     End Sub
 
 
