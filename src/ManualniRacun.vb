@@ -2,8 +2,6 @@ Imports System.Text.RegularExpressions
 Partial Public Class ManualniRacun
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents MivotroDatabaseDataSet As Global.ValriNix.MidlDatabaseDataSet
-
     ''' <summary>
     ''' On first display, fills in the receipt number, a zero total and the label list, then puts
     ''' the cursor on the worker name.
