@@ -266,18 +266,18 @@ Public Class IzvestajChoice
         Promet = IlUkup - StornUkup
         PrometPDV = IlPDV - StornPDV
 
-        Dim SortedIlRacs As List(Of RacIzvModel) = SortRacIzv(IzlazRacs)
-        Dim SortedStRacs As List(Of RacIzvModel) = SortRacIzv(StornoRacs)
-        Dim SortedIlPays As List(Of RacIzvPayModel) = SortRacIzvPays(IzlazPays)
-        Dim SortedStPays As List(Of RacIzvPayModel) = SortRacIzvPays(StornoPays)
+        Dim MergedIlRacs As List(Of RacIzvModel) = MergeRacIzv(IzlazRacs)
+        Dim MergedStRacs As List(Of RacIzvModel) = MergeRacIzv(StornoRacs)
+        Dim MergedIlPays As List(Of RacIzvPayModel) = MergeRacIzvPays(IzlazPays)
+        Dim MergedStPays As List(Of RacIzvPayModel) = MergeRacIzvPays(StornoPays)
 
         ' Sale payments above the item totals are change handed back. The excess comes off every
         ' payment line named "Gotovina". For example, items of 950 paid with 1000 in cash leave
         ' the cash line at 950.
         If IlUkup < UkupUplata Then
             'Ako ima hteli da uplate ili da daju vise para nazad kusuri
-            If SortedIlPays.Count > 0 Then
-                For Each IlPay In SortedIlPays
+            If MergedIlPays.Count > 0 Then
+                For Each IlPay In MergedIlPays
                     ' The match is on the display name, which WhichPay also gives to ids outside 0
                     ' to 6.
                     If (IlPay.NazivPay = "Gotovina") Then
@@ -290,11 +290,11 @@ Public Class IzvestajChoice
         ' Cash on hand is cash taken minus cash refunded, floored at zero and rounded to 2 places,
         ' away from zero. For example, 1200 in and 300 refunded gives 900; 1200 in and 1500
         ' refunded gives 0.
-        Pazar = Math.Round(PazarAmount(SortedIlPays, SortedStPays), 2, MidpointRounding.AwayFromZero)
+        Pazar = Math.Round(PazarAmount(MergedIlPays, MergedStPays), 2, MidpointRounding.AwayFromZero)
 
         'ovdje vrati neta vrednost artikla
-        If (SortedIlRacs.Count > 0) Then
-            For Each IlRac In SortedIlRacs
+        If (MergedIlRacs.Count > 0) Then
+            For Each IlRac In MergedIlRacs
                 ' Advance payment lines are merged by name, so the quantity can exceed 1. The
                 ' value is therefore the whole advance total, not a per-unit figure.
                 If (IlRac.NazivArtikla = "Uplata Avansa") Then
@@ -307,8 +307,8 @@ Public Class IzvestajChoice
             Next
         End If
 
-        If (SortedStRacs.Count > 0) Then
-            For Each StRac In SortedStRacs
+        If (MergedStRacs.Count > 0) Then
+            For Each StRac In MergedStRacs
                 If (StRac.NazivArtikla = "Refundacija uplaćeni Predračuna" Or StRac.NazivArtikla = "Refundacija Avansa") Then
                     StRac.Vrednost = StRac.Ukup
                 Else
@@ -318,10 +318,10 @@ Public Class IzvestajChoice
         End If
 
         Dim izvestajReport As IzvestajReport = New IzvestajReport()
-        izvestajReport.IzlazList = SortedIlRacs
-        izvestajReport.StornoList = SortedStRacs
-        izvestajReport.UplataTips = SortedIlPays
-        izvestajReport.RefundTips = SortedStPays
+        izvestajReport.IzlazList = MergedIlRacs
+        izvestajReport.StornoList = MergedStRacs
+        izvestajReport.UplataTips = MergedIlPays
+        izvestajReport.RefundTips = MergedStPays
         izvestajReport.IzlUkup = IlUkup
         izvestajReport.IzlPDV = IlPDV
         izvestajReport.StornUkup = StornUkup
@@ -339,62 +339,62 @@ Public Class IzvestajChoice
     End Sub
 
     ''' <summary>
-    ''' This does not sort. It merges entries with the same NazivArtikla, summing quantity and total
-    ''' into the first one seen, and keeps first-seen order. The first entry's Sifra is kept, and
-    ''' that entry object is changed in place.
+    ''' Merges entries with the same NazivArtikla, summing quantity and total into the first one
+    ''' seen, and keeps first-seen order. The first entry's Sifra is kept, and that entry object is
+    ''' changed in place.
     ''' </summary>
-    Private Function SortRacIzv(ByVal Unsorted As List(Of RacIzvModel)) As List(Of RacIzvModel)
-        Dim SortedList As List(Of RacIzvModel) = New List(Of RacIzvModel)
-        For Each item In Unsorted
-            If (SortedList.Count > 0) Then
+    Private Function MergeRacIzv(ByVal Unmerged As List(Of RacIzvModel)) As List(Of RacIzvModel)
+        Dim MergedList As List(Of RacIzvModel) = New List(Of RacIzvModel)
+        For Each item In Unmerged
+            If (MergedList.Count > 0) Then
                 Dim Exist As Boolean = False
                 Dim WhichExist As Integer = -1
-                For i = 0 To SortedList.Count - 1
-                    If (SortedList(i).NazivArtikla = item.NazivArtikla) Then
+                For i = 0 To MergedList.Count - 1
+                    If (MergedList(i).NazivArtikla = item.NazivArtikla) Then
                         Exist = True
                         WhichExist = i
                         Exit For
                     End If
                 Next
                 If (Exist = True) Then
-                    SortedList(WhichExist).Kolicina += item.Kolicina
-                    SortedList(WhichExist).Ukup += item.Ukup
+                    MergedList(WhichExist).Kolicina += item.Kolicina
+                    MergedList(WhichExist).Ukup += item.Ukup
                 Else
-                    SortedList.Add(item)
+                    MergedList.Add(item)
                 End If
             Else
-                SortedList.Add(item)
+                MergedList.Add(item)
             End If
         Next
-        Return SortedList
+        Return MergedList
     End Function
 
     ''' <summary>
     ''' Same merge by IdPay: amounts are summed into the first entry seen, whose NazivPay is kept.
     ''' </summary>
-    Private Function SortRacIzvPays(ByVal Unsorted As List(Of RacIzvPayModel)) As List(Of RacIzvPayModel)
-        Dim SortedList As List(Of RacIzvPayModel) = New List(Of RacIzvPayModel)
-        For Each item In Unsorted
-            If (SortedList.Count > 0) Then
+    Private Function MergeRacIzvPays(ByVal Unmerged As List(Of RacIzvPayModel)) As List(Of RacIzvPayModel)
+        Dim MergedList As List(Of RacIzvPayModel) = New List(Of RacIzvPayModel)
+        For Each item In Unmerged
+            If (MergedList.Count > 0) Then
                 Dim Exist As Boolean = False
                 Dim WhichExist As Integer = -1
-                For i = 0 To SortedList.Count - 1
-                    If (SortedList(i).IdPay = item.IdPay) Then
+                For i = 0 To MergedList.Count - 1
+                    If (MergedList(i).IdPay = item.IdPay) Then
                         Exist = True
                         WhichExist = i
                         Exit For
                     End If
                 Next
                 If (Exist = True) Then
-                    SortedList(WhichExist).UkupPay += item.UkupPay
+                    MergedList(WhichExist).UkupPay += item.UkupPay
                 Else
-                    SortedList.Add(item)
+                    MergedList.Add(item)
                 End If
             Else
-                SortedList.Add(item)
+                MergedList.Add(item)
             End If
         Next
-        Return SortedList
+        Return MergedList
     End Function
 
     ''' <summary>
