@@ -461,8 +461,6 @@ Public Class IzvestajChoice
             For i As Integer = 0 To (SQLControl.RecordCount - 1)
 
                 Dim Racun As IzvModel = New IzvModel
-                Racun.Rac = New RacunModel
-                Racun.Odg = New OdgovorModel
                 ' The SEND column holds the receipt JSON and RESPOND holds the response JSON. A
                 ' row that fails to deserialize throws out of this method.
                 Racun.Rac = JsonConvert.DeserializeObject(Of RacunModel)(SQLControl.DBDT(i).Item("SEND").ToString())
