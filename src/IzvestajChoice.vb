@@ -90,11 +90,11 @@ Public Class IzvestajChoice
                             ' swallowed, and the advance VAT is then simply not subtracted.
                             Try
                                 ReferentDateTime = Date.Parse(Rac.Rac.referentDocumentDT)
-                                Dim dtp As Date = New Date(ReferentDateTime.Year, ReferentDateTime.Month, ReferentDateTime.Day, 0, 0, 1)
-                                Dim dtd As Date = New Date(ReferentDateTime.Year, ReferentDateTime.Month, ReferentDateTime.Day, 23, 59, 59)
+                                Dim ReferentOdDate As Date = New Date(ReferentDateTime.Year, ReferentDateTime.Month, ReferentDateTime.Day, 0, 0, 1)
+                                Dim ReferentDoDate As Date = New Date(ReferentDateTime.Year, ReferentDateTime.Month, ReferentDateTime.Day, 23, 59, 59)
                                 ' This call also overwrites TxtStatus with the record count for
                                 ' that day.
-                                Dim Avans As List(Of IzvModel) = ReadAndConvertFromDatabase(dtp, dtd)
+                                Dim Avans As List(Of IzvModel) = ReadAndConvertFromDatabase(ReferentOdDate, ReferentDoDate)
                                 If (Avans.Count > 0) Then
                                     For Each AvansIzv In Avans
                                         If AvansIzv.Odg.invoiceNumber = Rac.Rac.referentDocumentNumber Then
