@@ -24,17 +24,13 @@ Public Class IzvestajReport
 
     Private Sub IzvestajReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Each name here must match a dataset name in the embedded Izvestaj.rdlc.
-        Dim ds As New ReportDataSource("IzlazUkup", IzlazList)
-        Me.ReportViewer.LocalReport.DataSources.Add(ds)
+        Me.ReportViewer.LocalReport.DataSources.Add(New ReportDataSource("IzlazUkup", IzlazList))
 
-        Dim ds1 As New ReportDataSource("RefunUkup", StornoList)
-        Me.ReportViewer.LocalReport.DataSources.Add(ds1)
+        Me.ReportViewer.LocalReport.DataSources.Add(New ReportDataSource("RefunUkup", StornoList))
 
-        Dim ds2 As New ReportDataSource("IzlazTip", UplataTips)
-        Me.ReportViewer.LocalReport.DataSources.Add(ds2)
+        Me.ReportViewer.LocalReport.DataSources.Add(New ReportDataSource("IzlazTip", UplataTips))
 
-        Dim ds3 As New ReportDataSource("StornoTip", RefundTips)
-        Me.ReportViewer.LocalReport.DataSources.Add(ds3)
+        Me.ReportViewer.LocalReport.DataSources.Add(New ReportDataSource("StornoTip", RefundTips))
 
         ' Amounts are passed as text formatted with "n" in the current culture, two decimals, e.g.
         ' 1234.5 becomes "1,234.50" under en-US; only turnover and takings get " RSD".
