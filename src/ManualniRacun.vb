@@ -237,9 +237,9 @@ Partial Public Class ManualniRacun
             Req.referentDocumentNumber = TxtRefDocBr.Text
             ' The text is converted to Date with the current culture. The parts below are not
             ' zero-padded, so month 3 is written as "3".
-            Dim MyDate As Date = TxtRefDocDt.Text
-            Req.referentDocumentDT = MyDate.Year.ToString & "/" & MyDate.Month.ToString & "/" & MyDate.Day.ToString &
-                " " & MyDate.Hour.ToString & ":" & MyDate.Minute.ToString & ":" & MyDate.Second.ToString & "." & MyDate.Millisecond.ToString
+            Dim RefDocDate As Date = TxtRefDocDt.Text
+            Req.referentDocumentDT = RefDocDate.Year.ToString & "/" & RefDocDate.Month.ToString & "/" & RefDocDate.Day.ToString &
+                " " & RefDocDate.Hour.ToString & ":" & RefDocDate.Minute.ToString & ":" & RefDocDate.Second.ToString & "." & RefDocDate.Millisecond.ToString
 
         End If
 
