@@ -270,113 +270,113 @@ Partial Public Class ManualniRacun
         ' total. Reordering the columns changes the request.
         For ii = 0 To DataArtikla.Rows.Count - 1
 
-            Dim art1 As New ReqToFisk.art
+            Dim Artikal As New ReqToFisk.art
             If Not IsDBNull(DataArtikla.Rows(ii).Cells(0).Value) Then
-                art1.GTIN = DataArtikla.Rows(ii).Cells(0).Value
+                Artikal.GTIN = DataArtikla.Rows(ii).Cells(0).Value
             End If
 
-            art1.name = DataArtikla.Rows(ii).Cells(1).Value
-            art1.unitPrice = DataArtikla.Rows(ii).Cells(2).Value
-            art1.quantity = DataArtikla.Rows(ii).Cells(3).Value
+            Artikal.name = DataArtikla.Rows(ii).Cells(1).Value
+            Artikal.unitPrice = DataArtikla.Rows(ii).Cells(2).Value
+            Artikal.quantity = DataArtikla.Rows(ii).Cells(3).Value
             ' Each character of the label string becomes its own label, so "AB" becomes "A" and
             ' "B".
             Dim TarArr = DataArtikla.Rows(ii).Cells(4).Value.ToString.ToCharArray
             If TarArr.Count > 0 Then
                 For Each Tar In TarArr
-                    art1.labels.Add(Tar.ToString)
+                    Artikal.labels.Add(Tar.ToString)
                 Next
             End If
-            art1.totalAmount = DataArtikla.Rows(ii).Cells(5).Value
-            Req.item.Add(art1)
+            Artikal.totalAmount = DataArtikla.Rows(ii).Cells(5).Value
+            Req.item.Add(Artikal)
         Next
 
         ' A checked method with an empty amount is still sent, with amount 0. Payments are added
         ' in this order: cash (1), other (0), card (2), cheque (3), transfer (4), voucher (5),
         ' instant (6).
         If CheckGotovina.Checked = True Then
-            Dim paym1 As New ReqToFisk.paymentModel
-            paym1.paymentType = 1
+            Dim Uplata As New ReqToFisk.paymentModel
+            Uplata.paymentType = 1
             If TxtGotovina.Text <> "" Then
-                paym1.amount = TxtGotovina.Text
-                paym1.amount = Math.Round(paym1.amount, 2)
+                Uplata.amount = TxtGotovina.Text
+                Uplata.amount = Math.Round(Uplata.amount, 2)
             Else
-                paym1.amount = 0
+                Uplata.amount = 0
             End If
-            Req.payment.Add(paym1)
+            Req.payment.Add(Uplata)
         End If
         If CheckDrugi.Checked = True Then
-            Dim paym1 As New ReqToFisk.paymentModel
-            paym1.paymentType = 0
+            Dim Uplata As New ReqToFisk.paymentModel
+            Uplata.paymentType = 0
             If TxtDrugi.Text <> "" Then
-                paym1.amount = TxtDrugi.Text
-                paym1.amount = Math.Round(paym1.amount, 2)
+                Uplata.amount = TxtDrugi.Text
+                Uplata.amount = Math.Round(Uplata.amount, 2)
             Else
-                paym1.amount = 0
+                Uplata.amount = 0
             End If
-            Req.payment.Add(paym1)
+            Req.payment.Add(Uplata)
         End If
 
 
         If CheckKartica.Checked = True Then
-            Dim paym1 As New ReqToFisk.paymentModel
-            paym1.paymentType = 2
+            Dim Uplata As New ReqToFisk.paymentModel
+            Uplata.paymentType = 2
             If TxtKartica.Text <> "" Then
-                paym1.amount = TxtKartica.Text
-                paym1.amount = Math.Round(paym1.amount, 2)
+                Uplata.amount = TxtKartica.Text
+                Uplata.amount = Math.Round(Uplata.amount, 2)
             Else
-                paym1.amount = 0
+                Uplata.amount = 0
             End If
-            Req.payment.Add(paym1)
+            Req.payment.Add(Uplata)
         End If
 
         If CheckCek.Checked = True Then
-            Dim paym1 As New ReqToFisk.paymentModel
-            paym1.paymentType = 3
+            Dim Uplata As New ReqToFisk.paymentModel
+            Uplata.paymentType = 3
 
             If TxtCek.Text <> "" Then
-                paym1.amount = TxtCek.Text
-                paym1.amount = Math.Round(paym1.amount, 2)
+                Uplata.amount = TxtCek.Text
+                Uplata.amount = Math.Round(Uplata.amount, 2)
             Else
-                paym1.amount = 0
+                Uplata.amount = 0
             End If
 
-            Req.payment.Add(paym1)
+            Req.payment.Add(Uplata)
         End If
 
         If CheckVirman.Checked = True Then
-            Dim paym1 As New ReqToFisk.paymentModel
-            paym1.paymentType = 4
+            Dim Uplata As New ReqToFisk.paymentModel
+            Uplata.paymentType = 4
             If TxtVirman.Text <> "" Then
-                paym1.amount = TxtVirman.Text
-                paym1.amount = Math.Round(paym1.amount, 2)
+                Uplata.amount = TxtVirman.Text
+                Uplata.amount = Math.Round(Uplata.amount, 2)
             Else
-                paym1.amount = 0
+                Uplata.amount = 0
             End If
-            Req.payment.Add(paym1)
+            Req.payment.Add(Uplata)
         End If
 
         If CheckVoucer.Checked = True Then
-            Dim paym1 As New ReqToFisk.paymentModel
-            paym1.paymentType = 5
+            Dim Uplata As New ReqToFisk.paymentModel
+            Uplata.paymentType = 5
             If TxtVoucer.Text <> "" Then
-                paym1.amount = TxtVoucer.Text
-                paym1.amount = Math.Round(paym1.amount, 2)
+                Uplata.amount = TxtVoucer.Text
+                Uplata.amount = Math.Round(Uplata.amount, 2)
             Else
-                paym1.amount = 0
+                Uplata.amount = 0
             End If
-            Req.payment.Add(paym1)
+            Req.payment.Add(Uplata)
         End If
 
         If CheckInstant.Checked = True Then
-            Dim paym1 As New ReqToFisk.paymentModel
-            paym1.paymentType = 6
+            Dim Uplata As New ReqToFisk.paymentModel
+            Uplata.paymentType = 6
             If TxtInstant.Text <> "" Then
-                paym1.amount = TxtInstant.Text
-                paym1.amount = Math.Round(paym1.amount, 2)
+                Uplata.amount = TxtInstant.Text
+                Uplata.amount = Math.Round(Uplata.amount, 2)
             Else
-                paym1.amount = 0
+                Uplata.amount = 0
             End If
-            Req.payment.Add(paym1)
+            Req.payment.Add(Uplata)
         End If
     End Sub
 
